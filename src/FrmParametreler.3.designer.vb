@@ -1,0 +1,4 @@
+Partial Class FrmParametreler
+    Inherits DevExpress.XtraEditors.XtraForm
+
+End Class
