@@ -58,6 +58,8 @@ Partial Public Class FrmParametreler
 
     Private Sub Sirket_sec(ByVal sender As System.Object, ByVal e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles txtsirket1.ButtonClick, txtsirket2.ButtonClick, txtcabavt.ButtonClick
         Try
+            Dim Frm As New FrmSirketList(sender)
+            Frm.ShowDialog()
         Catch ex As Exception
             Common.Msg.Hata(ex)
             Return

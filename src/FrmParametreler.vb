@@ -56,7 +56,7 @@ values(" & chkfatdurum.IsOn & ",?,?," & chkmuhdurum.IsOn & ",?,?,
 ?,?,?," & If(chkoto0.Checked = True, "False", "True") & "," & If(chkkayit2.Checked = True, "True", "false") & ",
 ?," & If(chksevno2.Checked = True, "True", "False") & ",'" & If(sevno.Text = "", 0, CInt(sevno.Text)) & "'," & chkstkkartdurum.IsOn & ",
 " & chkhizkartdurum.IsOn & "," & chkmuhkartdurum.IsOn & "," & chkcarkartdurum.IsOn & "," & chkkaskartdurum.IsOn & "," & chkbankartdurum.IsOn & "," & chkcsndurum.IsOn & ",
-" & If(chkkartkayit2.Checked = True, "False", "True") & ",?," & If(chkkartsevno2.Checked = True, "True", "False") & ",'" & If(kartsevno.Text = "", 0, CInt(kartsevno.Text)) & "',
+" & If(chkkartkayit2.Checked = True, "True", "False") & ",?," & If(chkkartsevno2.Checked = True, "True", "False") & ",'" & If(kartsevno.Text = "", 0, CInt(kartsevno.Text)) & "',
 " & chkstkkartdegistir.Checked & "," & chkcarkartdegistir.Checked & "," & chkmuhkartdegistir.Checked & "," & chkkaskartdegistir.Checked & "," & chkbankartdegistir.Checked & "," & chkhizkartdegistir.Checked & ",
 " & chkkasdurum.IsOn & ",?,?,
 " & chkbandurum.IsOn & ",?,?,
@@ -129,7 +129,7 @@ values(" & chkfatdurum.IsOn & ",?,?," & chkmuhdurum.IsOn & ",?,?,
     ''' Config flags decide which groups and switches can be edited. The stored values below are
     ''' loaded even into disabled controls.
     ''' </summary>
-    Private Sub Parametreler_Load(sender As Object, e As EventArgs)  'FrmParametreler  load
+    Private Sub Parametreler_Load(sender As Object, e As EventArgs) Handles MyBase.Load 'FrmParametreler  load
         Try
             grpcarfis.Enabled = Config.CariFis
             grpfatura.Enabled = Config.Fatura
@@ -212,16 +212,16 @@ values(" & chkfatdurum.IsOn & ",?,?," & chkmuhdurum.IsOn & ",?,?,
             txtsirket2.Text = Common.HedefSirket
 
             ' The Integer result becomes Boolean (1 = True, 0 = False). The two auto-start boxes
-            ' always get opposite states.
-            chkoto0.Checked = If(Param.OtomatikAcilis, 1, 0)
-            chkoto1.Checked = If(Param.OtomatikAcilis, 0, 1)
+            ' always get opposite states: chkoto1 (Evet) when auto-start was saved.
+            chkoto0.Checked = If(Param.OtomatikAcilis, 0, 1)
+            chkoto1.Checked = If(Param.OtomatikAcilis, 1, 0)
 
         Catch ex As Exception
             Common.Msg.Hata(ex)
         End Try
     End Sub
 
-    Private Sub Parametreler_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub Parametreler_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Try
             ' Any answer other than OK cancels the close, including a close started by
             ' SimpleButton2.
