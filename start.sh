@@ -9,4 +9,4 @@ bash stubs/services.sh
 BIN=src/bin/Debug/net48
 [ -f "$BIN/ZalvoVan.mdb" ] || sqlite3 "$BIN/ZalvoVan.mdb" < src/Schema/settings.sql
 export MONO_IOMAP=all
-if [ -n "$DISPLAY" ]; then exec mono "$BIN/ZalvoVan.exe"; else exec xvfb-run -a -s "-screen 0 1280x800x24" mono "$BIN/ZalvoVan.exe"; fi
+if [ -n "$DISPLAY" ]; then exec mono "$BIN/ZalvoVan.exe"; else exec xvfb-run -a -s "-screen 0 1600x900x24" mono "$BIN/ZalvoVan.exe"; fi

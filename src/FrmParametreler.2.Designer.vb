@@ -696,7 +696,6 @@ Partial Class FrmParametreler
         Me.GroupBox6.TabIndex = 11
         Me.GroupBox6.TabStop = False
         Me.GroupBox6.Text = "Hedef Fiş"
-        Me.GroupBox6.Visible = False
         '
         'GroupBox7
         '

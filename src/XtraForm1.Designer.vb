@@ -512,7 +512,6 @@ Partial Class XtraForm1
         Me.PanelControl1.Name = "PanelControl1"
         Me.PanelControl1.Size = New System.Drawing.Size(1220, 60)
         Me.PanelControl1.TabIndex = 4
-        Me.PanelControl1.Visible = False
         '
         'SeparatorControl2
         '
