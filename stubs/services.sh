@@ -7,6 +7,7 @@
 #      127.0.0.1:$ZALVOVAN_SQL_PORT (14330), started as
 #        dotnet stubs/SqlServer/bin/Release/net10.0/SqlServer.dll --port 14330 --mariadb-port 33306
 #      Its log is $ZALVOVAN_MARIADB_DIR/sqlserver.log; ZALVOVAN_SQL_TRACE=1 logs every statement.
+#      One that this script started is restarted when the stand-in has been rebuilt since.
 # The program connects with "Data Source=127.0.0.1,14330;Initial Catalog=master;User ID=sa;Password=Zalvo.2024;".
 # Sample data for tries and tests: mariadb --protocol=tcp -h127.0.0.1 -P33306 -usa -pZalvo.2024 < tests/data/sample.sql
 set -euo pipefail
@@ -65,9 +66,16 @@ echo "MariaDB: 127.0.0.1:$DB_PORT (data $DIR/data), login $LOGIN, databases mast
 # ---- SQL Server stand-in ----
 dotnet build "$ROOT/stubs/SqlServer/SqlServer.vbproj" -c Release -nologo -v q >"$DIR/build.log" 2>&1 \
     || { cat "$DIR/build.log" >&2; exit 1; }
+DLL="$ROOT/stubs/SqlServer/bin/Release/net10.0/SqlServer.dll"
+PIDFILE="$DIR/sqlserver.pid"
+# A stand-in that this script started from an older build is replaced.
+if port_open "$SQL_PORT" && [ -f "$PIDFILE" ] && [ "$DLL" -nt "$PIDFILE" ] && kill -0 "$(cat "$PIDFILE")" 2>/dev/null; then
+    kill "$(cat "$PIDFILE")"
+    wait_for "old SQL Server stand-in to stop" 20 bash -c "! (exec 3<>/dev/tcp/127.0.0.1/$SQL_PORT) 2>/dev/null"
+fi
 if ! port_open "$SQL_PORT"; then
-    setsid nohup dotnet "$ROOT/stubs/SqlServer/bin/Release/net10.0/SqlServer.dll" --port "$SQL_PORT" \
-        --mariadb-port "$DB_PORT" >>"$DIR/sqlserver.log" 2>&1 < /dev/null &
+    setsid nohup dotnet "$DLL" --port "$SQL_PORT" --mariadb-port "$DB_PORT" >>"$DIR/sqlserver.log" 2>&1 < /dev/null &
+    echo $! > "$PIDFILE"
     wait_for "SQL Server stand-in" 60 port_open "$SQL_PORT" || { tail -20 "$DIR/sqlserver.log" >&2; exit 1; }
 fi
 echo "SQL Server stand-in: 127.0.0.1:$SQL_PORT (TDS, runs on MariaDB 127.0.0.1:$DB_PORT), log $DIR/sqlserver.log"
