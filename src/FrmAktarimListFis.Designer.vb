@@ -365,6 +365,7 @@ Partial Class FrmAktarimListFis
         '
         Me.GroupControl1.CaptionImageOptions.Image = CType(resources.GetObject("GroupControl1.CaptionImageOptions.Image"), System.Drawing.Image)
         Me.GroupControl1.Controls.Add(Me.GridControl1)
+        Me.GroupControl1.CustomHeaderButtons.Add(New DevExpress.XtraEditors.ButtonsPanelControl.GroupBoxButton("Yenile"))
         Me.GroupControl1.CustomHeaderButtonsLocation = DevExpress.Utils.GroupElementLocation.AfterText
         Me.GroupControl1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.GroupControl1.Location = New System.Drawing.Point(0, 0)
