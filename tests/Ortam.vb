@@ -73,16 +73,66 @@ Public Module Ortam
         Dim Dosya = Path.Combine(Path.GetTempPath, "zalvovan-test-" & Guid.NewGuid.ToString("N") & ".mdb")
         Dim Sql = File.ReadAllText(Path.Combine(Kok, "src", "Schema", "settings.sql"))
         If SistemSatiri Then Sql &= $"{vbLf}INSERT INTO sistem VALUES('FIRMA1','FIRMA2','master','ZALVOVAN','127.0.0.1,{SqlPort}','{Kullanici}','{Sifre}');"
-        Dim p As New ProcessStartInfo("sqlite3", Dosya) With {.UseShellExecute = False, .RedirectStandardInput = True}
-        Using Islem = Process.Start(p)
-            Islem.StandardInput.Write(Sql)
-            Islem.StandardInput.Close()
-            Islem.WaitForExit()
-        End Using
+        Sqlite(Dosya, Sql)
         Common.ObredexBaglan.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Dosya
         Param.Read()
         Return Dosya
     End Function
+
+    ''' <summary>Runs SQL on a settings file with the sqlite3 client; returns what it prints.</summary>
+    Public Function Sqlite(Dosya As String, Sql As String) As String
+        Dim p As New ProcessStartInfo("sqlite3", Dosya) With {.UseShellExecute = False, .RedirectStandardInput = True, .RedirectStandardOutput = True}
+        Using Islem = Process.Start(p)
+            Islem.StandardInput.Write(Sql)
+            Islem.StandardInput.Close()
+            Dim Cikti = Islem.StandardOutput.ReadToEnd
+            Islem.WaitForExit()
+            Return Cikti.Trim
+        End Using
+    End Function
+
+    ''' <summary>A new main window, shown (Common.DtModul emptied first, as at a program start).</summary>
+    Public Function AnaPencere() As XtraForm1
+        Common.DtModul = New DataTable
+        Dim Pencere As New XtraForm1
+        Pencere.Show()
+        Return Pencere
+    End Function
+
+    ''' <summary>
+    ''' Runs Ac, which opens a T with ShowDialog, and Islem on that T while it is shown; a T that
+    ''' Islem leaves open is then closed. Fails when no T was shown; an error in Islem is raised here.
+    ''' </summary>
+    Public Sub Diyalog(Of T As Form)(Ac As Action, Islem As Action(Of T))
+        Dim Hata As Exception = Nothing, Goruldu = False
+        Dim Bekci As New Timer With {.Interval = 100}
+        AddHandler Bekci.Tick,
+            Sub()
+                Dim f = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(x) x.Visible)
+                If f Is Nothing Then Return
+                Bekci.Stop()
+                Goruldu = True
+                Try
+                    Islem(f)
+                Catch ex As Exception
+                    Hata = ex
+                End Try
+                If Not f.IsDisposed Then f.Dispose()
+            End Sub
+        Bekci.Start()
+        Try
+            Ac()
+        Finally
+            Bekci.Dispose()
+        End Try
+        If Hata IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(Hata).Throw()
+        If Not Goruldu Then Assert.Fail(GetType(T).Name & " açılmadı")
+    End Sub
+
+    ''' <summary>Raises a control's event through its own On... method (OnDoubleClick, OnKeyDown).</summary>
+    Public Sub Olay(Kontrol As Control, Yontem As String, e As EventArgs)
+        GetType(Control).GetMethod(Yontem, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Kontrol, {e})
+    End Sub
 
     ''' <summary>Calls a form's own (private) event handler, as its control's event does.</summary>
     Public Sub Tikla(Form As Object, Isleyici As String, Optional e As Object = Nothing)
