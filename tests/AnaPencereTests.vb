@@ -11,7 +11,7 @@ Public Class AnaPencereTests
 
     <TearDown>
     Public Sub Kapat()
-        Ana.Dispose()
+        PencereleriKapat()
         Param.Read()
     End Sub
 

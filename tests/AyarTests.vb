@@ -11,6 +11,11 @@ Public Class AyarTests
         Dosya = AyarDosyasi()
     End Sub
 
+    <TearDown>
+    Public Sub Kapat()
+        PencereleriKapat()
+    End Sub
+
     <Test>
     Public Sub SistemBilgileri_KayitliAyarlariGosterirSirketListesindenSecer()
         Dim Ana = AnaPencere()
@@ -23,7 +28,6 @@ Public Class AyarTests
                 Assert.AreEqual("FIRMA2", f.txtsirket1.Text)
                 f.SimpleButton3.PerformClick()
             End Sub)
-        Ana.Dispose()
     End Sub
 
     <Test>
@@ -35,17 +39,15 @@ Public Class AyarTests
     Public Sub SistemKaydi_HataVerirseGeriAlinirEskiSatirKalir()
         Sqlite(Dosya, "CREATE TRIGGER dolu BEFORE INSERT ON sistem BEGIN SELECT RAISE(ABORT, 'eklenemedi'); END;")
         Using f As New FrmSistem
-            f.Show()
-            f.txtsirket1.Text = "YENI"
-            Cevapla("OK")
-            f.SimpleButton2.PerformClick()
+            f.Show() : f.txtsirket1.Text = "YENI"
+            Cevapla("OK") : f.SimpleButton2.PerformClick()
         End Using
         Assert.AreEqual(1, Mesajlar.Count)
         StringAssert.Contains("eklenemedi", Mesajlar(0))
         Assert.AreEqual("FIRMA1|FIRMA2", Sqlite(Dosya, "select kaynak, hedef from sistem"))
     End Sub
 
-    ''' <summary>The chosen database name goes back only into a ButtonEdit (not a derived editor), on double-click or Enter.</summary>
+    ''' <summary>The chosen name goes back only into a ButtonEdit (not a derived editor), on double-click or Enter.</summary>
     <Test>
     Public Sub SirketListesi_AdiYalnizcaButtonEditeCiftTiklamaVeyaEnterIleYazar()
         Dim Kutu As New ButtonEdit, Combo As New ComboBoxEdit
@@ -55,14 +57,12 @@ Public Class AyarTests
         Assert.AreEqual({"FIRMA1", "True"}, {Kutu.Text, l.IsDisposed.ToString})
         l = Sec(New FrmSirketList(Combo), "FIRMA1", "OnDoubleClick", EventArgs.Empty)
         Assert.AreEqual({"", "False"}, {Combo.Text, l.IsDisposed.ToString})
-        l.Dispose()
     End Sub
 
     ''' <summary>Shows the list (if not shown), focuses the row of Ad and raises the grid's event.</summary>
     Private Function Sec(l As FrmSirketList, Ad As String, Yontem As String, e As EventArgs) As FrmSirketList
         If Not l.Visible Then l.Show()
-        Dim Adlar = CType(l.GridControl1.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(r) r("SIRDBNAME").ToString).ToList
-        l.GridView1.FocusedRowHandle = Adlar.IndexOf(Ad)
+        l.GridView1.FocusedRowHandle = CType(l.GridControl1.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString).ToList.IndexOf(Ad)
         Olay(l.GridControl1, Yontem, e)
         Return l
     End Function
@@ -77,51 +77,49 @@ Public Class AyarTests
         Diyalog(Of FrmParametreler)(Sub() Ana.BarButtonItem12.PerformClick(),
             Sub(f)
                 Assert.AreEqual({"FIRMA1", "FIRMA2", "ZALVOVAN"}, {f.txtsirket1.Text, f.txtsirket2.Text, f.txtcabavt.Text})
-                f.chkoto1.Checked = True
-                f.chkfatdurum.IsOn = True
-                f.txtfatsaha.Text = "Açıklama 1"
-                f.chkstkkartdurum.IsOn = True
-                f.kaybilkulkod.Text = "P01"
-                f.txtcarfissaha.SelectedIndex = 1
-                Cevapla("OK")
-                f.SimpleButton1.PerformClick()
+                f.chkoto1.Checked = True : f.chkfatdurum.IsOn = True : f.txtfatsaha.Text = "Açıklama 1"
+                f.chkstkkartdurum.IsOn = True : f.kaybilkulkod.Text = "P01" : f.txtcarfissaha.SelectedIndex = 1
+                Cevapla("OK") : f.SimpleButton1.PerformClick()
                 Assert.AreEqual({"Parametreler Başarıyla Kayıt Edildi..."}, Mesajlar)
-                Cevapla("No")
-                f.SimpleButton2.PerformClick()
+                Cevapla("No") : f.SimpleButton2.PerformClick()
                 Assert.AreEqual({"Pencereyi Kapatmak İstediğinizden Emin misiniz..."}, Mesajlar.Distinct)
                 Assert.IsTrue(f.Visible)
-                Cevapla("Yes")
-                f.SimpleButton2.PerformClick()
+                Cevapla("Yes") : f.SimpleButton2.PerformClick()
                 Assert.IsFalse(f.Visible)
             End Sub)
         Assert.AreEqual(1, Bizim().Length)
         Array.ForEach(Bizim(), Sub(v) Run.DeleteValue(v))
+        Run.Flush()
         Diyalog(Of FrmParametreler)(Sub() Ana.BarButtonItem12.PerformClick(),
             Sub(f)
                 Assert.AreEqual({True, False, True, True}, {f.chkoto1.Checked, f.chkoto0.Checked, f.chkfatdurum.IsOn, f.chkstkkartdurum.IsOn})
                 Assert.AreEqual({"Açıklama 1", "Özel Kod 2"}, {f.txtfatsaha.Text, f.txtcarfissaha.Text})
-                Cevapla("Yes")
             End Sub)
-        Ana.Dispose()
     End Sub
 
     ''' <summary>"Ekrandaki Bilgiyi Kullan" with an empty Pers.Kodu or Seviye No: a message, nothing written.</summary>
     <Test>
     Public Sub Parametreler_BosPersonelKoduVeSeviyeNoReddedilirHicbirSeyYazilmaz()
         Using f As New FrmParametreler
-            f.Show()
-            f.txtcarfissaha.SelectedIndex = 0
-            f.chkkayit1.Checked = True
-            f.kaybilkulkod.Text = ""
-            Cevapla("OK")
-            f.SimpleButton1.PerformClick()
-            f.kaybilkulkod.Text = "P01"
-            f.chksevno1.Checked = True
-            f.sevno.Text = ""
+            f.Show() : f.txtcarfissaha.SelectedIndex = 0
+            f.chkkayit1.Checked = True : f.kaybilkulkod.Text = ""
+            Cevapla("OK") : f.SimpleButton1.PerformClick()
+            f.kaybilkulkod.Text = "P01" : f.chksevno1.Checked = True : f.sevno.Text = ""
             f.SimpleButton1.PerformClick()
         End Using
         Assert.AreEqual({"Lütfen Personel Kodunu Giriniz ...", "Lütfen Seviye No Belirtiniz..."}, Mesajlar.Take(2))
         Assert.AreEqual("0", Sqlite(Dosya, "select count(*) from AYARLAR"))
+    End Sub
+
+    ''' <summary>"Kaynak Fişten Al" is saved alike for vouchers and cards: the transfer keeps the source's user code and level.</summary>
+    <Test>
+    Public Sub Parametreler_KaynakFistenAlFisVeKartIcinAyniKaydedilir()
+        Using f As New FrmParametreler
+            f.Show() : f.txtcarfissaha.SelectedIndex = 0
+            f.chkkayit2.Checked = True : f.chkkartkayit2.Checked = True : f.chksevno2.Checked = True : f.chkkartsevno2.Checked = True
+            Cevapla("OK") : f.SimpleButton1.PerformClick()
+        End Using
+        Assert.AreEqual({True, True, True, True}, {Param.KayitSistem, Param.KartKayitSistem, Param.SeviyeSistem, Param.KartSeviyeSistem})
     End Sub
 
     ''' <summary>Each pair stays opposite; the code or level box is open only with "Ekrandaki Bilgiyi Kullan", and emptied when shut.</summary>
@@ -131,9 +129,7 @@ Public Class AyarTests
             f.Show()
             For Each c In {Tuple.Create(f.chkkayit1, f.chkkayit2, CType(f.kaybilkulkod, Control)), Tuple.Create(f.chkkartkayit1, f.chkkartkayit2, CType(f.kartkayitbilkulkod, Control)),
                            Tuple.Create(f.chksevno1, f.chksevno2, CType(f.sevno, Control)), Tuple.Create(f.chkkartsevno1, f.chkkartsevno2, CType(f.kartsevno, Control))}
-                c.Item1.Checked = True
-                c.Item3.Text = "5"
-                c.Item1.Checked = False
+                c.Item1.Checked = True : c.Item3.Text = "5" : c.Item1.Checked = False
                 Assert.AreEqual({True, False, ""}, {c.Item2.Checked, c.Item3.Enabled, c.Item3.Text}, c.Item1.Name)
                 c.Item2.Checked = False
                 Assert.AreEqual({True, True}, {c.Item1.Checked, c.Item3.Enabled}, c.Item1.Name)

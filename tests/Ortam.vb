@@ -108,7 +108,7 @@ Public Module Ortam
         Dim Bekci As New Timer With {.Interval = 100}
         AddHandler Bekci.Tick,
             Sub()
-                Dim f = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(x) x.Visible)
+                Dim f = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(x) x.Visible AndAlso x.Modal)
                 If f Is Nothing Then Return
                 Bekci.Stop()
                 Goruldu = True
@@ -127,6 +127,13 @@ Public Module Ortam
         End Try
         If Hata IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(Hata).Throw()
         If Not Goruldu Then Assert.Fail(GetType(T).Name & " açılmadı")
+    End Sub
+
+    ''' <summary>Closes every open window without asking (a test's leftovers).</summary>
+    Public Sub PencereleriKapat()
+        For Each f In Application.OpenForms.Cast(Of Form).ToArray
+            f.Dispose()
+        Next
     End Sub
 
     ''' <summary>Raises a control's event through its own On... method (OnDoubleClick, OnKeyDown).</summary>

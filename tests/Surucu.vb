@@ -1,11 +1,11 @@
 Imports System.IO
 
 ''' <summary>
-''' The tests assembly's own start (it is an .exe), for the jobs that restart the program:
-''' Application.Restart under Mono starts "mono &lt;the same command line&gt;" again, so these run in
-''' a child process, never inside NUnit. Arguments: mode (yeniden | sistem), settings file, out file.
-''' The first run opens XtraForm1 and restarts it (Yeniden Başlat, or Kaydet in Sistem Bilgileri
-''' with the companies swapped); the restarted run writes its footer's companies to the out file.
+''' The tests' own start (the assembly is an .exe) for the jobs that restart the program, run in a
+''' child process since Application.Restart under Mono starts "mono" with the same command line.
+''' Args: yeniden | sistem, settings file, out file. The first run opens XtraForm1 and restarts it
+''' (Yeniden Başlat, or Sistem Bilgileri's Kaydet with the companies swapped); the restarted run
+''' writes its footer's companies to the out file.
 ''' </summary>
 Public Module Surucu
     Sub Main(Args As String())
@@ -62,6 +62,10 @@ Public Module Surucu
             Catch ex As ArgumentException
             End Try
         Next
-        Return If(File.Exists(Cikti), File.ReadAllText(Cikti), "bitmedi")
+        Dim Sonuc = If(File.Exists(Cikti), File.ReadAllText(Cikti), "bitmedi")
+        For Each Ek In {"", ".pid", ".ilk"}
+            File.Delete(Cikti & Ek)
+        Next
+        Return Sonuc
     End Function
 End Module
