@@ -141,8 +141,4 @@ Public Module Ortam
         GetType(Control).GetMethod(Yontem, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Kontrol, {e})
     End Sub
 
-    ''' <summary>Calls a form's own (private) event handler, as its control's event does.</summary>
-    Public Sub Tikla(Form As Object, Isleyici As String, Optional e As Object = Nothing)
-        Form.GetType.GetMethod(Isleyici, BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Public).Invoke(Form, {Form, e})
-    End Sub
 End Module
