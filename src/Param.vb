@@ -16,6 +16,7 @@ Namespace Global.ZalvoVanLibrary
         Public Shared Muhasebe As New MuhasebeAyar
         Public Shared Kasa As New KasaAyar
         Public Shared Banka As New BankaAyar
+        ''' <summary>Parametreler saves no column for the Çek/Senet card switch: its members stay False.</summary>
         Public Shared CekSenet As New CekSenetAyar
 
         Public Shared Fatura As New FisAyar
@@ -55,8 +56,6 @@ Namespace Global.ZalvoVanLibrary
                     Muhasebe.State = Evet(Rdr("muhkartaktarim")) : Muhasebe.MuhasebeDegistir = Evet(Rdr("muhkartdegistir"))
                     Kasa.State = Evet(Rdr("kaskartaktarim")) : Kasa.KasaDegistir = Evet(Rdr("kaskartdegistir"))
                     Banka.State = Evet(Rdr("bankartaktarim")) : Banka.BankaDegistir = Evet(Rdr("bankartdegistir"))
-                    ' Parametreler saves one Çek/Senet switch, csnaktarim, with the Çek/Senet voucher criteria.
-                    CekSenet.State = Evet(Rdr("csnaktarim"))
                     Fatura.Oku(Rdr, "ftaktarim", "ftsaha", "ftdeger")
                     MuhasebeFis.Oku(Rdr, "muhaktarim", "muhsaha", "muhdeger")
                     KasaFis.Oku(Rdr, "kasaktarim", "kassaha", "kasdeger")

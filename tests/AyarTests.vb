@@ -148,7 +148,7 @@ Public Class AyarTests
         Dim Evetler = Ciftler("otomatikcalis:OtomatikAcilis stkkartaktarim:Stok.State stkkartdegistir:Stok.StokDegistir hizkartaktarim:Hizmet.State " &
             "hizkartdegistir:Hizmet.HizmetDegistir carkartaktarim:Cari.State carkartdegistir:Cari.CariDegistir muhkartaktarim:Muhasebe.State " &
             "muhkartdegistir:Muhasebe.MuhasebeDegistir kaskartaktarim:Kasa.State kaskartdegistir:Kasa.KasaDegistir bankartaktarim:Banka.State " &
-            "bankartdegistir:Banka.BankaDegistir csnaktarim:CekSenet.State csnaktarim:CekSenetFis.State ftaktarim:Fatura.State muhaktarim:MuhasebeFis.State " &
+            "bankartdegistir:Banka.BankaDegistir csnaktarim:CekSenetFis.State ftaktarim:Fatura.State muhaktarim:MuhasebeFis.State " &
             "kasaktarim:KasaFis.State banaktarim:BankaFis.State carfisaktarim:CariFis.State kaybilsistem:KayitSistem sevnosistem:SeviyeSistem " &
             "kartkaybilsistem:KartKayitSistem kartsevnosistem:KartSeviyeSistem")
         For Each Sutun In Evetler.Select(Function(x) x(0)).Distinct
