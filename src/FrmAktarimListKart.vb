@@ -18,31 +18,15 @@ Public Class FrmAktarimListKart
     Sub New(fmodul As Moduller)
         InitializeComponent()
         modul = fmodul
-        Me.Text = "Kart Aktarım Listesi (" & ModulAdi(modul) & ")"
-        GridView1.ViewCaption = "Aktarılan " & ModulAdi(modul) & " Kartları"
+        Dim Adi As String = ZalvoVanLibrary.AktGenel.ModulAdi(modul, modul.ToString)
+        Me.Text = "Kart Aktarım Listesi (" & Adi & ")"
+        GridView1.ViewCaption = "Aktarılan " & Adi & " Kartları"
         Try
             Lay.EventObject(GridView1, MyBase.Name.ToString + modul.ToString)
         Catch ex As Exception
 
         End Try
     End Sub
-
-    ''' <summary>
-    ''' The name of the module's cards as the main window's buttons name them.
-    ''' </summary>
-    Private Shared Function ModulAdi(m As Moduller) As String
-        Select Case m
-            Case Moduller.Stok : Return "Stok"
-            Case Moduller.Cari : Return "Cari"
-            Case Moduller.Muhasebe : Return "Muhasebe"
-            Case Moduller.Hizmet : Return "Hizmet"
-            Case Moduller.Banka : Return "Banka"
-            Case Moduller.Kasa : Return "Kasa"
-            Case Moduller.Fatura : Return "Fatura"
-            Case Moduller.CekSenet : Return "Çek/Senet"
-        End Select
-        Return m.ToString
-    End Function
 
     ''' <summary>
     ''' Yenile runs this again, so it must be safe to repeat. The grid is rebound to a new table
