@@ -79,67 +79,22 @@ Public Class FrmDevir
         Dim Trans As SqlTransaction = Baglan.BeginTransaction
         Try
             ' Cari: one row per CARKART account.
-            Dim cmd As New SqlCommand
-            cmd.Connection = Baglan
-            cmd.Transaction = Trans
-            cmd.CommandText =
+            Adet += Yaz(Trans, YIL, Tarih,
 "SELECT CARKOD KOD,
 (SELECT ISNULL(SUM(CASE WHEN CARHARGCFLAG=1 THEN CARHARTUTAR ELSE 0 END-
 CASE WHEN CARHARGCFLAG=2 THEN CARHARTUTAR ELSE 0 END),0)
 FROM " & KOD1 & "..CARHAR WHERE CARHARCARKOD=CARKOD AND CARHAROZELFIS=0 AND YEAR(CARHARTAR)=@YIL) BAKIYE
-FROM " & KOD1 & "..CARKART ORDER BY CARKOD"
-            cmd.Parameters.AddWithValue("@YIL", YIL)
-            Dim DtCari As New DataTable
-            Dim Adap As New SqlDataAdapter(cmd)
-            Adap.Fill(DtCari)
-
-            For Each Row As DataRow In DtCari.Rows
-                Dim Bakiye As Decimal = If(IsDBNull(Row("BAKIYE")), 0D, CDec(Row("BAKIYE")))
-                If Bakiye = 0 Then Continue For
-                Dim Ekle As New SqlCommand
-                Ekle.Connection = Baglan
-                Ekle.Transaction = Trans
-                Ekle.CommandText = "INSERT INTO " & KOD2 & "..CARHAR (CARHARCARKOD,CARHARGCFLAG,CARHARTUTAR,CARHAROZELFIS,CARHARTAR) VALUES (@KOD,@GCFLAG,@TUTAR,@OZELFIS,@TARIH)"
-                Ekle.Parameters.AddWithValue("@KOD", Row("KOD").ToString)
-                ' A debit balance opens as a debit (1), a credit balance as a credit (2).
-                Ekle.Parameters.AddWithValue("@GCFLAG", If(Bakiye > 0, 1, 2))
-                Ekle.Parameters.AddWithValue("@TUTAR", Math.Abs(Bakiye))
-                Ekle.Parameters.AddWithValue("@OZELFIS", 0)
-                Ekle.Parameters.AddWithValue("@TARIH", Tarih)
-                Ekle.ExecuteNonQuery()
-                Adet += 1
-            Next
+FROM " & KOD1 & "..CARKART ORDER BY CARKOD",
+                "INSERT INTO " & KOD2 & "..CARHAR (CARHARCARKOD,CARHARGCFLAG,CARHARTUTAR,CARHAROZELFIS,CARHARTAR) VALUES (@KOD,@FLAG,@TUTAR,@OZEL,@TARIH)")
 
             ' Muhasebe: one row per MUHHESAP account, the same shape on MUHHAR.
-            cmd = New SqlCommand
-            cmd.Connection = Baglan
-            cmd.Transaction = Trans
-            cmd.CommandText =
+            Adet += Yaz(Trans, YIL, Tarih,
 "SELECT MUHKOD KOD,
 (SELECT ISNULL(SUM(CASE WHEN MUHHARBATIPI=1 THEN MUHHARTUTAR ELSE 0 END-
 CASE WHEN MUHHARBATIPI=2 THEN MUHHARTUTAR ELSE 0 END),0)
 FROM " & KOD1 & "..MUHHAR WHERE MUHHARMUHKOD=MUHKOD AND MUHHAROZELFLAG=0 AND YEAR(MUHHARTAR)=@YIL) BAKIYE
-FROM " & KOD1 & "..MUHHESAP ORDER BY MUHKOD"
-            cmd.Parameters.AddWithValue("@YIL", YIL)
-            Dim DtMuh As New DataTable
-            Adap = New SqlDataAdapter(cmd)
-            Adap.Fill(DtMuh)
-
-            For Each Row As DataRow In DtMuh.Rows
-                Dim Bakiye As Decimal = If(IsDBNull(Row("BAKIYE")), 0D, CDec(Row("BAKIYE")))
-                If Bakiye = 0 Then Continue For
-                Dim Ekle As New SqlCommand
-                Ekle.Connection = Baglan
-                Ekle.Transaction = Trans
-                Ekle.CommandText = "INSERT INTO " & KOD2 & "..MUHHAR (MUHHARMUHKOD,MUHHARBATIPI,MUHHARTUTAR,MUHHAROZELFLAG,MUHHARTAR) VALUES (@KOD,@BATIPI,@TUTAR,@OZELFLAG,@TARIH)"
-                Ekle.Parameters.AddWithValue("@KOD", Row("KOD").ToString)
-                Ekle.Parameters.AddWithValue("@BATIPI", If(Bakiye > 0, 1, 2))
-                Ekle.Parameters.AddWithValue("@TUTAR", Math.Abs(Bakiye))
-                Ekle.Parameters.AddWithValue("@OZELFLAG", 0)
-                Ekle.Parameters.AddWithValue("@TARIH", Tarih)
-                Ekle.ExecuteNonQuery()
-                Adet += 1
-            Next
+FROM " & KOD1 & "..MUHHESAP ORDER BY MUHKOD",
+                "INSERT INTO " & KOD2 & "..MUHHAR (MUHHARMUHKOD,MUHHARBATIPI,MUHHARTUTAR,MUHHAROZELFLAG,MUHHARTAR) VALUES (@KOD,@FLAG,@TUTAR,@OZEL,@TARIH)")
 
             Trans.Commit()
         Catch ex As Exception
@@ -151,6 +106,32 @@ FROM " & KOD1 & "..MUHHESAP ORDER BY MUHKOD"
         Finally
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
         End Try
+        Return Adet
+    End Function
+
+    ''' <summary>
+    ''' Reads each account's balance (KOD, BAKIYE) with Secim and writes the non-zero ones with
+    ''' Ekle: a debit balance opens as a debit (1), a credit balance as a credit (2).
+    ''' </summary>
+    Private Function Yaz(Trans As SqlTransaction, YIL As Integer, Tarih As Date, Secim As String, Ekle As String) As Integer
+        Dim cmd As New SqlCommand(Secim, Baglan, Trans)
+        cmd.Parameters.AddWithValue("@YIL", YIL)
+        Dim Dt As New DataTable
+        Dim Adap As New SqlDataAdapter(cmd)
+        Adap.Fill(Dt)
+        Dim Adet As Integer = 0
+        For Each Row As DataRow In Dt.Rows
+            Dim Bakiye As Decimal = If(IsDBNull(Row("BAKIYE")), 0D, CDec(Row("BAKIYE")))
+            If Bakiye = 0 Then Continue For
+            cmd = New SqlCommand(Ekle, Baglan, Trans)
+            cmd.Parameters.AddWithValue("@KOD", Row("KOD").ToString)
+            cmd.Parameters.AddWithValue("@FLAG", If(Bakiye > 0, 1, 2))
+            cmd.Parameters.AddWithValue("@TUTAR", Math.Abs(Bakiye))
+            cmd.Parameters.AddWithValue("@OZEL", 0)
+            cmd.Parameters.AddWithValue("@TARIH", Tarih)
+            cmd.ExecuteNonQuery()
+            Adet += 1
+        Next
         Return Adet
     End Function
 End Class
