@@ -135,7 +135,7 @@ Public Class FrmAktarimListFis
                     GridView1.Columns("csnrefno2").Visible = True
                     GridView1.Columns("bankarrefno1").Visible = True
                     GridView1.Columns("bankarrefno2").Visible = True
-                    Me.Text = "Aktarım Listesi (Muhasebe)"
+                    Me.Text = "Aktarım Listesi (Çek/Senet)"
                 Case Moduller.BankaFis
                     GridView1.Columns("refno1").Visible = False
                     GridView1.Columns("refno2").Visible = False
@@ -178,6 +178,7 @@ Public Class FrmAktarimListFis
                     Me.Text = "Aktarım Listesi (Kasa)"
             End Select
         Catch ex As Exception
+            If baglan.State = ConnectionState.Open Then baglan.Close()
             ZalvoVanCommon.ZalvoVan.Common.Msg.Hata(ex)
         End Try
     End Sub

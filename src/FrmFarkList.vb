@@ -121,6 +121,7 @@ order by KOD "
             GridControl1.DataSource = Dt
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
         Catch ex As Exception
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Common.Msg.Hata(ex)
         End Try
     End Sub

@@ -100,8 +100,7 @@ values(" & chkfatdurum.IsOn & ",?,?," & chkmuhdurum.IsOn & ",?,?,
                 tran.Commit()
                 Common.ObredexBaglan.Close()
                 ZalvoVanLibrary.Param.Read()
-                ' The Run value is only ever written here, never removed. Choosing the other
-                ' option leaves an existing entry in the registry.
+                ' The Run value is written when auto-start is chosen and removed when it is not.
                 If chkoto1.Checked = True Then
                     Try
                         Dim Key As RegistryKey
@@ -110,6 +109,14 @@ values(" & chkfatdurum.IsOn & ",?,?," & chkmuhdurum.IsOn & ",?,?,
                         ' already committed, the settings stay saved.
                         Key = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True)
                         Key.SetValue(My.Application.Info.CompanyName + ".exe", Application.ExecutablePath.ToString())
+                        Key.Close()
+                    Catch ex As Exception
+                    End Try
+                Else
+                    Try
+                        Dim Key As RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True)
+                        Key.DeleteValue(My.Application.Info.CompanyName + ".exe", False)
+                        Key.Close()
                     Catch ex As Exception
                     End Try
                 End If
@@ -118,6 +125,7 @@ values(" & chkfatdurum.IsOn & ",?,?," & chkmuhdurum.IsOn & ",?,?,
             Catch ex As Exception
                 ' If Rollback itself throws, the outer Catch reports it instead.
                 tran.Rollback()
+                Common.ObredexBaglan.Close()
                 Common.Msg.Hata(ex)
             End Try
         Catch ex As Exception

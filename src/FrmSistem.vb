@@ -72,6 +72,7 @@ Public Class FrmSistem
             Catch ex As Exception
                 ' Also undoes the delete, so the previous settings stay in place.
                 Tran.Rollback()
+                Baglandb.Close()
                 Common.Msg.Hata(ex)
             End Try
 
@@ -98,10 +99,11 @@ Public Class FrmSistem
                 ' The Access path is not stored in sistem. It is rebuilt from the startup folder
                 ' and only set when a settings row exists.
                 txtObredexVt.Text = Application.StartupPath + Common.ObredexAcName
-                Baglandb.Close()
             End If
+            Baglandb.Close()
 
         Catch ex As Exception
+            If Baglandb.State = ConnectionState.Open Then Baglandb.Close()
             Common.Msg.Hata(ex)
         End Try
     End Sub

@@ -309,7 +309,7 @@ Public Class XtraForm1
     Private Sub BarButtonItem27_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem27.ItemClick
         Try
             ' Transfer is called before the window is built; if it throws, the catch skips the
-            ' window entirely. Each click starts a new transfer and opens a new window.
+            ' window and shows the error. Each click starts a new transfer and opens a new window.
             Dim TransferThread = New ZalvoVanLibrary.AktGenel
             TransferThread.Transfer()
 
@@ -322,6 +322,7 @@ Public Class XtraForm1
             frm.Text = "Bekleyen & Günlük Aktarımlar"
             frm.Show()
         Catch ex As Exception
+            Common.Msg.Hata(ex)
 
         End Try
     End Sub

@@ -71,9 +71,9 @@ Public Class AyarTests
     <Test>
     Public Sub Parametreler_KaydederSorarakKapanirTekrarAcilincaKayitliDegerleriGosterir()
         Dim Ana = AnaPencere()
-        Dim Run = Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Run")
-        Dim Bizim = Function() Run.GetValueNames.Where(Function(v) Application.ExecutablePath.Equals(Run.GetValue(v))).ToArray
-        Array.ForEach(Bizim(), Sub(v) Run.DeleteValue(v))
+        Dim Run = Function() Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Run")
+        Dim Bizim = Function() Run().GetValueNames.Where(Function(v) Application.ExecutablePath.Equals(Run().GetValue(v))).ToArray
+        Array.ForEach(Bizim(), Sub(v) Run().DeleteValue(v))
         Diyalog(Of FrmParametreler)(Sub() Ana.BarButtonItem12.PerformClick(),
             Sub(f)
                 Assert.AreEqual({"FIRMA1", "FIRMA2", "ZALVOVAN"}, {f.txtsirket1.Text, f.txtsirket2.Text, f.txtcabavt.Text})
@@ -88,8 +88,8 @@ Public Class AyarTests
                 Assert.IsFalse(f.Visible)
             End Sub)
         Assert.AreEqual(1, Bizim().Length)
-        Array.ForEach(Bizim(), Sub(v) Run.DeleteValue(v))
-        Run.Flush()
+        Array.ForEach(Bizim(), Sub(v) Run().DeleteValue(v))
+        Run().Flush()
         Diyalog(Of FrmParametreler)(Sub() Ana.BarButtonItem12.PerformClick(),
             Sub(f)
                 Assert.AreEqual({True, False, True, True}, {f.chkoto1.Checked, f.chkoto0.Checked, f.chkfatdurum.IsOn, f.chkstkkartdurum.IsOn})
