@@ -223,6 +223,12 @@ values(" & chkfatdurum.IsOn & ",?,?," & chkmuhdurum.IsOn & ",?,?,
             ' always get opposite states: chkoto1 (Evet) when auto-start was saved.
             chkoto0.Checked = If(Param.OtomatikAcilis, 0, 1)
             chkoto1.Checked = If(Param.OtomatikAcilis, 1, 0)
+            ' The Kayıt Bilgisi and Seviye No pairs show as saved; a code or level box shut by its
+            ' pair is emptied, so the values are set after the boxes.
+            chkkayit1.Checked = Not Param.KayitSistem : chkkayit2.Checked = Param.KayitSistem
+            chksevno1.Checked = Not Param.SeviyeSistem : chksevno2.Checked = Param.SeviyeSistem
+            kaybilkulkod.Text = Param.KayitKulKod
+            sevno.Text = If(Param.SeviyeNo = 0, "", Param.SeviyeNo)
 
         Catch ex As Exception
             Common.Msg.Hata(ex)

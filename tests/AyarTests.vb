@@ -78,7 +78,7 @@ Public Class AyarTests
             Sub(f)
                 Assert.AreEqual({"FIRMA1", "FIRMA2", "ZALVOVAN"}, {f.txtsirket1.Text, f.txtsirket2.Text, f.txtcabavt.Text})
                 f.chkoto1.Checked = True : f.chkfatdurum.IsOn = True : f.txtfatsaha.Text = "Açıklama 1"
-                f.chkstkkartdurum.IsOn = True : f.kaybilkulkod.Text = "P01" : f.txtcarfissaha.SelectedIndex = 1
+                f.chkstkkartdurum.IsOn = True : f.chkkayit1.Checked = True : f.kaybilkulkod.Text = "P01" : f.txtcarfissaha.SelectedIndex = 1 : f.chksevno2.Checked = True
                 Cevapla("OK") : f.SimpleButton1.PerformClick()
                 Assert.AreEqual({"Parametreler Başarıyla Kayıt Edildi..."}, Mesajlar)
                 Cevapla("No") : f.SimpleButton2.PerformClick()
@@ -93,7 +93,8 @@ Public Class AyarTests
         Diyalog(Of FrmParametreler)(Sub() Ana.BarButtonItem12.PerformClick(),
             Sub(f)
                 Assert.AreEqual({True, False, True, True}, {f.chkoto1.Checked, f.chkoto0.Checked, f.chkfatdurum.IsOn, f.chkstkkartdurum.IsOn})
-                Assert.AreEqual({"Açıklama 1", "Özel Kod 2"}, {f.txtfatsaha.Text, f.txtcarfissaha.Text})
+                Assert.AreEqual({"Açıklama 1", "Özel Kod 2", "P01"}, {f.txtfatsaha.Text, f.txtcarfissaha.Text, f.kaybilkulkod.Text})
+                Assert.AreEqual({True, False, True, False}, {f.chkkayit1.Checked, f.chkkayit2.Checked, f.chksevno2.Checked, f.chksevno1.Checked})
             End Sub)
     End Sub
 
