@@ -146,7 +146,7 @@ Namespace Global.ZalvoVanLibrary
         ''' REFNO, TARIH (first row's date), SATIR (row count), by REFNO. An empty criteria value
         ''' selects nothing. The pass and the window both use this.
         ''' </summary>
-        Public Function BekleyenFisler(Baglan As SqlConnection, m As FisModul, Optional Tr As SqlTransaction = Nothing) As DataTable
+        Public Function BekleyenFisler(Baglan As SqlConnection, m As FisModul) As DataTable
             Dim Dt As New DataTable
             If m.Ayar.SahaDeger Is Nothing OrElse m.Ayar.SahaDeger.Trim = "" Then
                 Dt.Columns.Add("REFNO", GetType(Integer))
@@ -157,7 +157,6 @@ Namespace Global.ZalvoVanLibrary
             Dim Kolon As String = KriterKolon(m.Tablo, m.Ayar.Saha)
             Dim Komut As New SqlCommand
             Komut.Connection = Baglan
-            Komut.Transaction = Tr
             Komut.CommandTimeout = 0
             Komut.CommandText = "select F." & m.Tablo & "REFNO as REFNO, MIN(F." & m.Tablo & "TAR) as TARIH, COUNT(*) as SATIR from " &
                 Common.KaynakSirket & ".." & m.Tablo & " F WITH(NOLOCK) where F." & Kolon & "=@deger and not exists (select 1 from " &
