@@ -1,4 +1,0 @@
-Partial Class FrmParametreler
-    Inherits DevExpress.XtraEditors.XtraForm
-
-End Class
