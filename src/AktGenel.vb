@@ -100,10 +100,10 @@ Namespace Global.ZalvoVanLibrary
 
         ''' <summary>Starts one pass on a background thread and returns at once.</summary>
         Public Sub Transfer()
-            Dim Is1 As New Thread(AddressOf Aktar)
-            Is1.IsBackground = True
-            Is1.Name = "AktGenel"
-            Is1.Start()
+            Dim Arkaplan As New Thread(AddressOf Aktar)
+            Arkaplan.IsBackground = True
+            Arkaplan.Name = "AktGenel"
+            Arkaplan.Start()
         End Sub
 
         ''' <summary>

@@ -46,9 +46,9 @@ Public Class FrmAktarimListFis
             ' The module goes in as its numeric enum value in text form, so a module whose value
             ' is 3 is sent as "3".
             cmd.Parameters.AddWithValue("@modul", CInt(modul).ToString)
-            Dim dr As New SqlDataAdapter(cmd)
+            Dim da As New SqlDataAdapter(cmd)
             Dim dt As New DataTable
-            dr.Fill(dt)
+            da.Fill(dt)
             GridControl1.DataSource = dt
             GridView1.OptionsBehavior.Editable = False
             baglan.Close()
@@ -232,9 +232,9 @@ Public Class FrmAktarimListFis
             cmd.CommandText = "select * FROM " & ObredexName & "..TRANSFERHAR WITH(NOLOCK) WHERE REFNO=@refno AND MODUL=@modul ORDER BY TARIH DESC"
             cmd.Parameters.AddWithValue("@refno", refno.ToString)
             cmd.Parameters.AddWithValue("@modul", CInt(modul).ToString)
-            Dim dr As New SqlDataAdapter(cmd)
+            Dim da As New SqlDataAdapter(cmd)
             Dim dt As New DataTable
-            dr.Fill(dt)
+            da.Fill(dt)
             GridControl2.DataSource = dt
             baglan.Close()
             ' GridView2 builds its columns from the returned table, so these lookups need TARIH,

@@ -40,9 +40,9 @@ Public Class FrmAktarimListKart
             cmd.Connection = baglan
             cmd.CommandText = "select * from " & ObredexName & "..TRANSFERKART WITH(NOLOCK) where MODUL=@modul ORDER BY TARIH DESC"
             cmd.Parameters.AddWithValue("@modul", CInt(modul))
-            Dim dr As New SqlDataAdapter(cmd)
+            Dim da As New SqlDataAdapter(cmd)
             Dim dt As New DataTable
-            dr.Fill(dt)
+            da.Fill(dt)
             GridControl1.DataSource = dt
             GridView1.OptionsBehavior.Editable = False
             baglan.Close()

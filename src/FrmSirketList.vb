@@ -24,25 +24,25 @@ Partial Public Class FrmSirketList
 #Region "Events"
 
     Private Sub FrmSirketList_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Dim scx As New SqlClient.SqlConnection(Common.ConnectionString.ConnectionString)
+        Dim baglan As New SqlClient.SqlConnection(Common.ConnectionString.ConnectionString)
         Try
-            If scx.State = ConnectionState.Open Then scx.Close()
-            scx.Open()
-            Dim scm As New SqlClient.SqlCommand
-            scm.Connection = scx
+            If baglan.State = ConnectionState.Open Then baglan.Close()
+            baglan.Open()
+            Dim cmd As New SqlClient.SqlCommand
+            cmd.Connection = baglan
             ' The alias SIRDBNAME must match the grid column's FieldName and the key read on
             ' double-click. The list includes system databases.
-            scm.CommandText = "SELECT name SIRDBNAME FROM sys.databases ORDER BY name"
-            Dim da As New SqlClient.SqlDataAdapter(scm)
+            cmd.CommandText = "SELECT name SIRDBNAME FROM sys.databases ORDER BY name"
+            Dim da As New SqlClient.SqlDataAdapter(cmd)
             Dim dt As New DataTable
             da.Fill(dt)
             GridControl1.DataSource = dt
 
-            If scx.State = ConnectionState.Open Then scx.Close()
+            If baglan.State = ConnectionState.Open Then baglan.Close()
 
         Catch ex As Exception
             ' Closes the connection when Open or Fill fails, before the error is shown.
-            If scx.State = ConnectionState.Open Then scx.Close()
+            If baglan.State = ConnectionState.Open Then baglan.Close()
             Common.Msg.Hata(ex)
             Return
         End Try

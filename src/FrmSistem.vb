@@ -129,7 +129,7 @@ Public Class FrmSistem
         End Try
     End Sub
 
-    Private Sub Txtcabavt2_ButtonClick(sender As Object, e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles txtObredexVt.ButtonClick
+    Private Sub TxtObredexVt_ButtonClick(sender As Object, e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles txtObredexVt.ButtonClick
         Try
 
             Dim OpenFile As New OpenFileDialog

@@ -283,11 +283,11 @@ Public Class XtraForm1
         Try
             ' A single Now is read so that every label shows the same instant; separate reads
             ' could show 05:45 with seconds 00 at a minute boundary.
-            Dim x As Date = Now
-            txtGun.Text = x.ToString("dddd")
-            txtSaat.Text = x.ToString("HH:mm")
-            txtSaniye.Text = x.ToString("ss")
-            txtTarih.Text = x.ToString("dd.MM.yyyy")
+            Dim Simdi As Date = Now
+            txtGun.Text = Simdi.ToString("dddd")
+            txtSaat.Text = Simdi.ToString("HH:mm")
+            txtSaniye.Text = Simdi.ToString("ss")
+            txtTarih.Text = Simdi.ToString("dd.MM.yyyy")
             txtHedef.Text = Common.HedefSirket
             txtKaynak.Text = Common.KaynakSirket
         Catch ex As Exception
@@ -295,10 +295,10 @@ Public Class XtraForm1
         End Try
     End Sub
     ''' <summary>
-    ''' Wired to Timer2.Tick despite its name. Timer2 keeps the default 100 ms interval, so the
-    ''' clock and both company names refresh about ten times a second.
+    ''' Timer2 keeps the default 100 ms interval, so the clock and both company names refresh
+    ''' about ten times a second.
     ''' </summary>
-    Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer2.Tick
+    Private Sub Timer2_Tick(sender As Object, e As EventArgs) Handles Timer2.Tick
         Try
             Footer()
         Catch ex As Exception
@@ -310,8 +310,8 @@ Public Class XtraForm1
         Try
             ' Transfer is called before the window is built; if it throws, the catch skips the
             ' window and shows the error. Each click starts a new transfer and opens a new window.
-            Dim TransferThread = New ZalvoVanLibrary.AktGenel
-            TransferThread.Transfer()
+            Dim Aktarim = New ZalvoVanLibrary.AktGenel
+            Aktarim.Transfer()
 
             Dim frm As New DevExpress.XtraEditors.XtraForm
             Dim sp As New DevExpress.XtraEditors.SplitContainerControl With {.Dock = DockStyle.Fill}
