@@ -20,8 +20,8 @@ Public Class FrmAktarimListFis
         InitializeComponent()
         modul = fmodul
         Try
-            Lay.EventObject(GridView1, MyBase.Name.ToString + modul.ToString)
-            Lay.EventObject(GridView2, MyBase.Name.ToString + modul.ToString)
+            Lay.EventObject(GridView1, MyBase.Name + modul.ToString)
+            Lay.EventObject(GridView2, MyBase.Name + modul.ToString)
         Catch ex As Exception
 
         End Try
@@ -198,10 +198,7 @@ Public Class FrmAktarimListFis
         Try
             ' Negative handles, such as the auto-filter row enabled in the designer, have no
             ' record, so no history is loaded for them.
-            If GridView1.FocusedRowHandle >= 0 Then
-            Else
-                Exit Sub
-            End If
+            If GridView1.FocusedRowHandle < 0 Then Exit Sub
             Dim cmd As New SqlCommand
             If baglan.State = ConnectionState.Open Then baglan.Close()
             baglan.Open()

@@ -22,7 +22,7 @@ Public Class FrmAktarimListKart
         Me.Text = "Kart Aktarım Listesi (" & Adi & ")"
         GridView1.ViewCaption = "Aktarılan " & Adi & " Kartları"
         Try
-            Lay.EventObject(GridView1, MyBase.Name.ToString + modul.ToString)
+            Lay.EventObject(GridView1, MyBase.Name + modul.ToString)
         Catch ex As Exception
 
         End Try

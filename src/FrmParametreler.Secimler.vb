@@ -62,7 +62,6 @@ Partial Public Class FrmParametreler
             Frm.ShowDialog()
         Catch ex As Exception
             Common.Msg.Hata(ex)
-            Return
         End Try
     End Sub
 

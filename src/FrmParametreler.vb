@@ -81,7 +81,7 @@ values(" & chkfatdurum.IsOn & ",?,?," & chkmuhdurum.IsOn & ",?,?,
                 cmd.Parameters.AddWithValue("?", txtcsndeger.Text)
                 ' The column list has carfisdeger before carfissaha, so the value is added before
                 ' the field.
-                cmd.Parameters.AddWithValue("?", txtcarfisdeger.Text.ToString().Trim())
+                cmd.Parameters.AddWithValue("?", txtcarfisdeger.Text.Trim())
                 ' If no item is selected, SelectedItem is Nothing, ToString throws, and the whole
                 ' save is rolled back.
                 cmd.Parameters.AddWithValue("?", txtcarfissaha.SelectedItem.ToString().Trim())
@@ -108,7 +108,7 @@ values(" & chkfatdurum.IsOn & ",?,?," & chkmuhdurum.IsOn & ",?,?,
                         ' throws. The empty Catch swallows that, and because the transaction is
                         ' already committed, the settings stay saved.
                         Key = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True)
-                        Key.SetValue(My.Application.Info.CompanyName + ".exe", Application.ExecutablePath.ToString())
+                        Key.SetValue(My.Application.Info.CompanyName + ".exe", Application.ExecutablePath)
                         Key.Close()
                     Catch ex As Exception
                     End Try
@@ -219,10 +219,10 @@ values(" & chkfatdurum.IsOn & ",?,?," & chkmuhdurum.IsOn & ",?,?,
             txtsirket1.Text = Common.KaynakSirket
             txtsirket2.Text = Common.HedefSirket
 
-            ' The Integer result becomes Boolean (1 = True, 0 = False). The two auto-start boxes
-            ' always get opposite states: chkoto1 (Evet) when auto-start was saved.
-            chkoto0.Checked = If(Param.OtomatikAcilis, 0, 1)
-            chkoto1.Checked = If(Param.OtomatikAcilis, 1, 0)
+            ' The two auto-start boxes always get opposite states: chkoto1 (Evet) when auto-start
+            ' was saved.
+            chkoto0.Checked = Not Param.OtomatikAcilis
+            chkoto1.Checked = Param.OtomatikAcilis
             ' The Kayıt Bilgisi and Seviye No pairs show as saved; a code or level box shut by its
             ' pair is emptied, so the values are set after the boxes.
             chkkayit1.Checked = Not Param.KayitSistem : chkkayit2.Checked = Param.KayitSistem
@@ -311,23 +311,19 @@ values(" & chkfatdurum.IsOn & ",?,?," & chkmuhdurum.IsOn & ",?,?,
     Private Sub Sevno_EnabledChanged(sender As Object, e As EventArgs) Handles sevno.EnabledChanged, kaybilkulkod.EnabledChanged, kartkayitbilkulkod.EnabledChanged, kartsevno.EnabledChanged
         Try
             If sender.name.ToString = "kaybilkulkod" Then
-                If kaybilkulkod.Enabled = True Then
-                Else
+                If Not kaybilkulkod.Enabled Then
                     kaybilkulkod.Text = ""
                 End If
             ElseIf sender.name.ToString = "sevno" Then
-                If sevno.Enabled = True Then
-                Else
+                If Not sevno.Enabled Then
                     sevno.Text = ""
                 End If
             ElseIf sender.name.ToString = "kartkayitbilkulkod" Then
-                If kartkayitbilkulkod.Enabled = True Then
-                Else
+                If Not kartkayitbilkulkod.Enabled Then
                     kartkayitbilkulkod.Text = ""
                 End If
             ElseIf sender.name.ToString = "kartsevno" Then
-                If kartsevno.Enabled = True Then
-                Else
+                If Not kartsevno.Enabled Then
                     kartsevno.Text = ""
                 End If
             End If

@@ -44,13 +44,12 @@ Partial Public Class FrmSirketList
             ' Closes the connection when Open or Fill fails, before the error is shown.
             If baglan.State = ConnectionState.Open Then baglan.Close()
             Common.Msg.Hata(ex)
-            Return
         End Try
     End Sub
 
     Private Sub GridControl1_DoubleClick(sender As Object, e As EventArgs) Handles GridControl1.DoubleClick
         Try
-            If Me.Fbtn Is Nothing = False Then
+            If Fbtn IsNot Nothing Then
                 ' Exact type match, so a control derived from ButtonEdit is not written to and the
                 ' form stays open.
                 If Fbtn.GetType Is GetType(DevExpress.XtraEditors.ButtonEdit) Then
@@ -61,7 +60,6 @@ Partial Public Class FrmSirketList
                 End If
             End If
         Catch ex As Exception
-            Return
         End Try
     End Sub
 

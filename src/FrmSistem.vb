@@ -134,7 +134,7 @@ Public Class FrmSistem
 
             Dim OpenFile As New OpenFileDialog
             If OpenFile.ShowDialog() = DialogResult.OK Then
-                txtObredexVt.Text = OpenFile.FileName.ToString.Trim
+                txtObredexVt.Text = OpenFile.FileName.Trim
             End If
         Catch ex As Exception
             Common.Msg.Hata(ex)
