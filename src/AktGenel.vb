@@ -1,6 +1,7 @@
 Imports System.Data.SqlClient
 Imports System.Threading
 Imports ZalvoVanCommon.ZalvoVan
+Imports ObredexCommon.Obredex.Enums
 
 Namespace Global.ZalvoVanLibrary
     ''' <summary>
@@ -49,22 +50,22 @@ Namespace Global.ZalvoVanLibrary
         ''' <summary>Read at call time, so the Param values saved last are the ones used.</summary>
         Public Shared Function FisModulleri() As List(Of FisModul)
             Return New List(Of FisModul) From {
-                New FisModul With {.Modul = 2, .Adi = "Cari", .Tablo = "CARHAR", .Anahtar = "carrefno", .Ayar = Param.CariFis},
-                New FisModul With {.Modul = 3, .Adi = "Fatura", .Tablo = "FATFIS", .Anahtar = "refno", .Ayar = Param.Fatura},
-                New FisModul With {.Modul = 4, .Adi = "Muhasebe", .Tablo = "MUHHAR", .Anahtar = "muhrefno", .Ayar = Param.MuhasebeFis},
-                New FisModul With {.Modul = 5, .Adi = "Çek/Senet", .Tablo = "CSNHAR", .Anahtar = "csnrefno", .Ayar = Param.CekSenetFis},
-                New FisModul With {.Modul = 38, .Adi = "Kasa", .Tablo = "KASHAR", .Anahtar = "kasrefno", .Ayar = Param.KasaFis},
-                New FisModul With {.Modul = 39, .Adi = "Banka", .Tablo = "BANHAR", .Anahtar = "banrefno", .Ayar = Param.BankaFis}}
+                New FisModul With {.Modul = Moduller.CariFis, .Adi = "Cari", .Tablo = "CARHAR", .Anahtar = "carrefno", .Ayar = Param.CariFis},
+                New FisModul With {.Modul = Moduller.FaturaFis, .Adi = "Fatura", .Tablo = "FATFIS", .Anahtar = "refno", .Ayar = Param.Fatura},
+                New FisModul With {.Modul = Moduller.MuhasebeFis, .Adi = "Muhasebe", .Tablo = "MUHHAR", .Anahtar = "muhrefno", .Ayar = Param.MuhasebeFis},
+                New FisModul With {.Modul = Moduller.CekSenedFis, .Adi = "Çek/Senet", .Tablo = "CSNHAR", .Anahtar = "csnrefno", .Ayar = Param.CekSenetFis},
+                New FisModul With {.Modul = Moduller.KasaFis, .Adi = "Kasa", .Tablo = "KASHAR", .Anahtar = "kasrefno", .Ayar = Param.KasaFis},
+                New FisModul With {.Modul = Moduller.BankaFis, .Adi = "Banka", .Tablo = "BANHAR", .Anahtar = "banrefno", .Ayar = Param.BankaFis}}
         End Function
 
         Public Shared Function KartModulleri() As List(Of KartModul)
             Return New List(Of KartModul) From {
-                New KartModul With {.Modul = 1, .Adi = "Stok", .Tablo = "STKKART", .Onek = "STK", .KodKolon = "STKKOD", .State = Param.Stok.State, .Degistir = Param.Stok.StokDegistir},
-                New KartModul With {.Modul = 2, .Adi = "Cari", .Tablo = "CARKART", .Onek = "CAR", .KodKolon = "CARKOD", .State = Param.Cari.State, .Degistir = Param.Cari.CariDegistir},
-                New KartModul With {.Modul = 4, .Adi = "Muhasebe", .Tablo = "MUHHESAP", .Onek = "MUH", .KodKolon = "MUHKOD", .State = Param.Muhasebe.State, .Degistir = Param.Muhasebe.MuhasebeDegistir},
-                New KartModul With {.Modul = 41, .Adi = "Hizmet", .Tablo = "HIZKART", .Onek = "HIZ", .KodKolon = "HIZKOD", .State = Param.Hizmet.State, .Degistir = Param.Hizmet.HizmetDegistir},
-                New KartModul With {.Modul = 38, .Adi = "Kasa", .Tablo = "KASKART", .Onek = "KAS", .KodKolon = "KASKOD", .State = Param.Kasa.State, .Degistir = Param.Kasa.KasaDegistir},
-                New KartModul With {.Modul = 39, .Adi = "Banka", .Tablo = "BANKART", .Onek = "BAN", .KodKolon = "BANKOD", .State = Param.Banka.State, .Degistir = Param.Banka.BankaDegistir}}
+                New KartModul With {.Modul = Moduller.Stok, .Adi = "Stok", .Tablo = "STKKART", .Onek = "STK", .KodKolon = "STKKOD", .State = Param.Stok.State, .Degistir = Param.Stok.StokDegistir},
+                New KartModul With {.Modul = Moduller.Cari, .Adi = "Cari", .Tablo = "CARKART", .Onek = "CAR", .KodKolon = "CARKOD", .State = Param.Cari.State, .Degistir = Param.Cari.CariDegistir},
+                New KartModul With {.Modul = Moduller.Muhasebe, .Adi = "Muhasebe", .Tablo = "MUHHESAP", .Onek = "MUH", .KodKolon = "MUHKOD", .State = Param.Muhasebe.State, .Degistir = Param.Muhasebe.MuhasebeDegistir},
+                New KartModul With {.Modul = Moduller.Hizmet, .Adi = "Hizmet", .Tablo = "HIZKART", .Onek = "HIZ", .KodKolon = "HIZKOD", .State = Param.Hizmet.State, .Degistir = Param.Hizmet.HizmetDegistir},
+                New KartModul With {.Modul = Moduller.Kasa, .Adi = "Kasa", .Tablo = "KASKART", .Onek = "KAS", .KodKolon = "KASKOD", .State = Param.Kasa.State, .Degistir = Param.Kasa.KasaDegistir},
+                New KartModul With {.Modul = Moduller.Banka, .Adi = "Banka", .Tablo = "BANKART", .Onek = "BAN", .KodKolon = "BANKOD", .State = Param.Banka.State, .Degistir = Param.Banka.BankaDegistir}}
         End Function
 
         ''' <summary>The module's name as XtraForm1 put it in Common.DtModul, else the given one.</summary>
