@@ -1,4 +1,4 @@
-''' <summary>Jobs 1 (start, footer), 12 (Arka Planda Çalış / Göster), 13 (Yeniden Başlat), 14 (Çıkış).</summary>
+''' <summary>The main window: start, footer, Arka Planda Çalış / Göster, Yeniden Başlat, Çıkış.</summary>
 <TestFixture>
 Public Class AnaPencereTests
     Private Ana As XtraForm1

@@ -1,7 +1,7 @@
 Imports DevExpress.XtraEditors
 Imports Microsoft.Win32
 
-''' <summary>Jobs 7 (Sistem Bilgileri, FrmSirketList) and 8 (Parametreler), and the rules they rest on.</summary>
+''' <summary>Sistem Bilgileri (FrmSistem, FrmSirketList) and Parametreler, and the rules they rest on.</summary>
 <TestFixture>
 Public Class AyarTests
     Private Dosya As String

@@ -1,11 +1,11 @@
 Imports System.IO
 
 ''' <summary>
-''' The tests' own start (the assembly is an .exe) for the jobs that restart the program, run in a
-''' child process since Application.Restart under Mono starts "mono" with the same command line.
-''' Args: yeniden | sistem, settings file, out file. The first run opens XtraForm1 and restarts it
-''' (Yeniden Başlat, or Sistem Bilgileri's Kaydet with the companies swapped); the restarted run
-''' writes its footer's companies to the out file.
+''' The tests' own start (the assembly is an .exe) for the main window's items that restart the
+''' program, run in a child process since Application.Restart under Mono starts "mono" with the same
+''' command line. Args: yeniden | sistem, settings file, out file. The first run opens XtraForm1 and
+''' restarts it (Yeniden Başlat, or Sistem Bilgileri's Kaydet with the companies swapped); the
+''' restarted run writes its footer's companies to the out file.
 ''' </summary>
 Public Module Surucu
     Sub Main(Args As String())
